@@ -7,7 +7,7 @@
     <asp:RequiredFieldValidator id="vldLastName" runat="server" ControlToValidate="txtLastName" ErrorMessage="Last name is required">*</asp:RequiredFieldValidator><br>
     Street <asp:TextBox id="txtStreetAddress1" runat="server"></asp:TextBox>
     <asp:RequiredFieldValidator id="vldStreetAddress1" runat="server" ControlToValidate="txtStreetAddress1" ErrorMessage="Street address is required">*</asp:RequiredFieldValidator><br>
-    Street <asp:TextBox id="txtStreetAddress2" runat="server"></asp:TextBox><br>
+    Street 2 <asp:TextBox id="txtStreetAddress2" runat="server"></asp:TextBox><br>
     City <asp:TextBox id="txtCity" runat="server"></asp:TextBox>
     <asp:RequiredFieldValidator id="vldCity" runat="server" ControlToValidate="txtCity" ErrorMessage="City is required">*</asp:RequiredFieldValidator>
     State <asp:DropDownList id="drpState" runat="server">
